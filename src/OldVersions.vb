@@ -34,10 +34,6 @@ Public Class OldVersions
         ' The default cut-off is 90 days before now, as the DTP tooltip says.
         DTP.Value = DateAdd(DateInterval.Day, -90, Date.Now())
 
-        ' PrüfeDatei runs on TH and writes straight to DGV and the labels; with this set to False,
-        ' WinForms does not throw on those cross-thread calls. It must be set before step 4 starts
-        ' the thread.
-        System.Windows.Forms.Control.CheckForIllegalCrossThreadCalls = False
         Me.Text = "Version 1.5 Freeware: Löscht ausgewählter Dateien aus den Verzeichnissen: " & SuchStr
 
         With Me.DGV
@@ -284,9 +280,8 @@ Public Class OldVersions
     Private Sub GetLeereOrdner(ByVal PfadSammlung As ArrayList)
         leereOrdner.Clear()
         For Each AktDir As String In PfadSammlung
-            ' Only files directly inside count; a folder with subfolders but no files is listed as
-            ' empty.
-            If Directory.GetFiles(AktDir).Length = 0 Then
+            ' A folder counts as empty only without files and without subfolders.
+            If Directory.GetFileSystemEntries(AktDir).Length = 0 Then
                 leereOrdner.Add(AktDir)
             End If
         Next
@@ -307,28 +302,33 @@ Public Class OldVersions
                     ' Only files strictly older than the picker value are kept, and that value
                     ' includes the time of day.
                     If fi.LastWriteTime < DTP.Value Then
-                        ' Cell order is path, size, checkbox; index 2 is used for the checkbox
-                        ' everywhere. Size is in kB of 1000 bytes and CInt rounds half to even:
-                        ' 1,500 bytes gives 2, 2,500 gives 2, 499 gives 0.
-                        DGV.Rows.Add(fi.FullName, CInt(fi.Length / 1000).ToString, False)
-                        ' The sum is an Integer in kB. Past 2,147,483,647 an OverflowException
-                        ' ends the loop through the Catch, and Ready still fires.
-                        freierSpeicherplatz = freierSpeicherplatz + CInt(fi.Length / 1000)
-                        LBFreierspeicher.Text = freierSpeicherplatz.ToString
-                        LBFreierspeicher.Refresh()
-                        DGV.Refresh()
+                        ' The grid and the labels are changed on the window's own thread.
+                        Me.Invoke(Sub()
+                                      ' Cell order is path, size, checkbox; index 2 is used for the
+                                      ' checkbox everywhere. Size is in kB of 1000 bytes and CInt
+                                      ' rounds half to even: 1,500 bytes gives 2, 2,500 gives 2,
+                                      ' 499 gives 0.
+                                      DGV.Rows.Add(fi.FullName, CInt(fi.Length / 1000).ToString, False)
+                                      ' The sum is an Integer in kB. Past 2,147,483,647 an
+                                      ' OverflowException ends the loop through the Catch, and Ready
+                                      ' still fires.
+                                      freierSpeicherplatz = freierSpeicherplatz + CInt(fi.Length / 1000)
+                                      LBFreierspeicher.Text = freierSpeicherplatz.ToString
+                                      LBFreierspeicher.Refresh()
+                                      DGV.Refresh()
+                                  End Sub)
                     End If
                 Else
-                    DGV.Refresh()
+                    Me.Invoke(Sub() DGV.Refresh())
                     Exit For
                 End If
             Next
         Catch ex As Exception
 
         End Try
-        ' This is raised on TH, so Dateiengesammelt also runs on the worker thread. It still fires
-        ' after a stop or after any exception caught above.
-        RaiseEvent Ready()
+        ' Dateiengesammelt runs on the window's thread. Ready still fires after any exception caught
+        ' above; after Stopp, Button6_Click raises it.
+        Me.Invoke(Sub() RaiseEvent Ready())
     End Sub
 
 
@@ -346,11 +346,10 @@ Public Class OldVersions
             MyAkudirs = Directory.GetDirectories(Pfad)
 
             For Each myAktDir In MyAkudirs
-                ' Contains tests the whole path, not only the folder name, and is case-sensitive.
+                ' Contains tests the folder's own name, not the whole path, and is case-sensitive.
                 ' A matching folder is not searched further, so its subfolders are never
-                ' collected. If the chosen path itself contains the search string, every direct
-                ' subfolder matches.
-                If myAktDir.Contains(SuchStr) Then
+                ' collected.
+                If Path.GetFileName(myAktDir).Contains(SuchStr) Then
                     Sammlung.Add(myAktDir)
                     AnzahlPfade = AnzahlPfade + 1
                     LBAnzahl.Text = AnzahlPfade.ToString
@@ -455,8 +454,10 @@ Public Class OldVersions
         If e.ColumnIndex = 2 Then
             Dim ChkCell As DataGridViewCheckBoxCell = DGV(e.ColumnIndex, e.RowIndex)
 
-            ' A DBNull value leaves the counters unchanged.
-            If Not DBNull.Value.Equals(ChkCell.Value) Then
+            ' A DBNull value leaves the counters unchanged, and so does a value that the row's Tag
+            ' shows as counted already: Mono also raises this event when the value stays the same.
+            If Not DBNull.Value.Equals(ChkCell.Value) AndAlso CBool(ChkCell.Value) <> CBool(DGV.Rows(e.RowIndex).Tag) Then
+                DGV.Rows(e.RowIndex).Tag = CBool(ChkCell.Value)
                 If CBool(ChkCell.Value) = True Then
                     ' Counters change by one step per change: True adds the row's size, False
                     ' subtracts it.
@@ -492,22 +493,21 @@ Public Class OldVersions
 
     Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT6.Click
 
-        BT6.Visible = False
-
         ' The list is rebuilt just before deleting, so folders that got files since the last check
         ' are left alone.
         GetLeereOrdner(SuchpfadSammlung)
         Try
             If leereOrdner.Count > 0 Then
                 For Each ordnerPfad As String In leereOrdner
-                    ' Delete without the recursive flag throws on a folder that still has
-                    ' subfolders. The empty Catch then ends the loop, and later folders stay.
                     System.IO.Directory.Delete(ordnerPfad)
+                    ' Steps 3 and 5 and a later count no longer look for the deleted folder.
+                    SuchpfadSammlung.Remove(ordnerPfad)
                 Next
             End If
         Catch ex As Exception
 
         End Try
+        BT6.Visible = False
 
 
     End Sub
