@@ -26,6 +26,8 @@ Public Class OldVersions
     Private TOL As New ToolTip
 
     Private Sub OldVersions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' A filter run still going is stopped, so it does not call into the closed window.
+        If TH IsNot Nothing AndAlso TH.IsAlive Then Button6_Click(sender, e)
         System.Diagnostics.Process.Start("www.tooling.example")
     End Sub
 
@@ -300,8 +302,8 @@ Public Class OldVersions
                 If Not Stopp Then
                     Dim fi As FileInfo = New FileInfo(str)
                     ' Only files strictly older than the picker value are kept, and that value
-                    ' includes the time of day.
-                    If fi.LastWriteTime < DTP.Value Then
+                    ' includes the time of day. Files gone since step 3 are skipped.
+                    If fi.Exists AndAlso fi.LastWriteTime < DTP.Value Then
                         ' The grid and the labels are changed on the window's own thread.
                         Me.Invoke(Sub()
                                       ' Cell order is path, size, checkbox; index 2 is used for the
@@ -439,6 +441,8 @@ Public Class OldVersions
     End Sub
 
     Private Sub DTP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP.ValueChanged
+        ' A filter run still going for the earlier date is stopped before the grid is cleared.
+        If TH IsNot Nothing AndAlso TH.IsAlive Then Button6_Click(sender, e)
         DGV.Rows.Clear()
         DGV.Visible = False
         BT4.Visible = True

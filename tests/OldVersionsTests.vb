@@ -52,6 +52,17 @@ Public Class OldVersionsTests
         Schritte1bis4()
     End Sub
 
+    ''' <summary>500 old files of 1 kByte, then steps 1 to 4 until Step 4 has listed its first row.</summary>
+    Private Sub VieleDateienBisErsteZeileInSchritt4()
+        For i As Integer = 1 To 500
+            Datei(Path.Combine("P", "OldVersions", "t" & i & ".ipt"), 1000)
+        Next
+        Schritt1und2(Wurzel)
+        Fenster.BT3.PerformClick()
+        Fenster.BT4.PerformClick()
+        Warte(Function() Fenster.DGV.Rows.Count > 0)
+    End Sub
+
     Private Sub Warte(ByVal bedingung As Func(Of Boolean))
         Dim bis As Date = Date.Now.AddSeconds(60)
         While Not bedingung() AndAlso Date.Now < bis
@@ -135,14 +146,24 @@ Public Class OldVersionsTests
     End Sub
 
     <Fact>
-    Public Sub StoppBehältGefundeneZeilen()
-        For i As Integer = 1 To 500
-            Datei(Path.Combine("P", "OldVersions", "t" & i & ".ipt"), 1000)
+    Public Sub Schritt4ÜbergehtDateiDieSeitSchritt3Fehlt()
+        For Each name As String In {"a.ipt", "b.ipt", "c.ipt"}
+            Datei(Path.Combine("P", "OldVersions", name), 1000)
         Next
         Schritt1und2(Wurzel)
         Fenster.BT3.PerformClick()
+        ' The first collected file goes, so that others are still to be read after it.
+        Dim sammlung As ArrayList = CType(Fenster.GetType().GetField("DateiSammlung", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fenster), ArrayList)
+        File.Delete(sammlung(0).ToString)
         Fenster.BT4.PerformClick()
-        Warte(Function() Fenster.DGV.Rows.Count > 0)
+        Warte(Function() Not Fenster.BTStopp.Visible)
+        Assert.Equal(2, Fenster.DGV.Rows.Count)
+        Assert.Equal("2", Fenster.LBFreierspeicher.Text)
+    End Sub
+
+    <Fact>
+    Public Sub StoppBehältGefundeneZeilen()
+        VieleDateienBisErsteZeileInSchritt4()
         Fenster.BTStopp.PerformClick()
         For i As Integer = 1 To 20
             Application.DoEvents()
@@ -153,6 +174,30 @@ Public Class OldVersionsTests
         Assert.False(Fenster.BTStopp.Visible)
         Assert.True(Fenster.AlleAuswählen.Visible)
         Assert.True(Fenster.keineAuswählen.Visible)
+    End Sub
+
+    <Fact>
+    Public Sub NeuesDatumHältLaufendenSchritt4AnDerNeueZähltJedeDateiEinmal()
+        VieleDateienBisErsteZeileInSchritt4()
+        Fenster.DTP.Value = Date.Today.AddDays(-100)
+        For i As Integer = 1 To 20
+            Application.DoEvents()
+        Next
+        Fenster.BT4.PerformClick()
+        Warte(Function() Not Fenster.BTStopp.Visible)
+        Assert.Equal(500, Zeilen().Count)
+        Assert.Equal("500", Fenster.LBFreierspeicher.Text)
+    End Sub
+
+    <Fact>
+    Public Sub SchließenHältLaufendenSchritt4An()
+        VieleDateienBisErsteZeileInSchritt4()
+        ' Closing opens the web address: stubs/, four levels above the runner's folder
+        ' tests/bin/Debug/net48, stands in for the browser.
+        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine("..", "..", "..", "..", "stubs")) & Path.PathSeparator & Environment.GetEnvironmentVariable("PATH"))
+        Dim lauf As Threading.Thread = CType(Fenster.GetType().GetField("TH", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(Fenster), Threading.Thread)
+        Fenster.Close()
+        Assert.True(lauf.Join(10000))
     End Sub
 
     <Fact>
@@ -229,5 +274,7 @@ Public Class OldVersionsTests
         Assert.False(Directory.Exists(Path.Combine(Wurzel, "P2", "OldVersions")))
         Assert.True(Directory.Exists(mitUnterordner))
         Assert.False(Fenster.BT6.Visible)
+        Fenster.BT3.PerformClick()
+        Assert.Equal("0", Fenster.LBDateiAnzahl.Text)
     End Sub
 End Class
