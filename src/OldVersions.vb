@@ -27,7 +27,7 @@ Public Class OldVersions
 
     Private Sub OldVersions_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' A filter run still going is stopped, so it does not call into the closed window.
-        If TH IsNot Nothing AndAlso TH.IsAlive Then Button6_Click(sender, e)
+        If TH IsNot Nothing AndAlso TH.IsAlive Then BTStopp_Click(sender, e)
         System.Diagnostics.Process.Start("www.tooling.example")
     End Sub
 
@@ -118,10 +118,10 @@ Public Class OldVersions
 
     End Sub
 
-        ''' <summary>
-        ''' Step 1 resets all counters. After a cancelled dialog Suchpfad is left empty.
-        ''' </summary>
-        Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT1.Click
+    ''' <summary>
+    ''' Step 1 resets all counters. After a cancelled dialog Suchpfad is left empty.
+    ''' </summary>
+    Private Sub BT1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT1.Click
         ' Wo soll gesucht werden
 
         FBD.ShowNewFolderButton = False
@@ -155,7 +155,7 @@ Public Class OldVersions
 
     End Sub
 
-    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT2.Click
+    Private Sub BT2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT2.Click
         BT3.Visible = False
         LB4.Visible = False
         BT2.Visible = False
@@ -176,14 +176,14 @@ Public Class OldVersions
         GetLeereOrdner(SuchpfadSammlung)
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTFehler.Click
+    Private Sub BTFehler_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTFehler.Click
         LB1.Visible = False
         BTFehler.Visible = False
         BT3.Visible = True
         LB4.Visible = True
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT3.Click
+    Private Sub BT3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT3.Click
         BT3.Visible = False
         LB4.Visible = False
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
@@ -194,7 +194,7 @@ Public Class OldVersions
         GB2.Visible = True
     End Sub
 
-    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT4.Click
+    Private Sub BT4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT4.Click
         BT4.Visible = False
         LB5.Visible = False
         BTStopp.Visible = True
@@ -235,7 +235,7 @@ Public Class OldVersions
 
     End Sub
 
-    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTStopp.Click
+    Private Sub BTStopp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BTStopp.Click
         Stopp = True
         Try
             If TH.IsAlive Then
@@ -249,13 +249,13 @@ Public Class OldVersions
         End Try
     End Sub
 
-    Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles keineAuswählen.Click
+    Private Sub keineAuswählen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles keineAuswählen.Click
         For Each dgvr As DataGridViewRow In DGV.Rows
             dgvr.Cells(2).Value = False
         Next
     End Sub
 
-    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleAuswählen.Click
+    Private Sub AlleAuswählen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AlleAuswählen.Click
         For Each dgvr As DataGridViewRow In DGV.Rows
             dgvr.Cells(2).Value = True
         Next
@@ -329,7 +329,7 @@ Public Class OldVersions
 
         End Try
         ' Dateiengesammelt runs on the window's thread. Ready still fires after any exception caught
-        ' above; after Stopp, Button6_Click raises it.
+        ' above; after Stopp, BTStopp_Click raises it.
         Me.Invoke(Sub() RaiseEvent Ready())
     End Sub
 
@@ -366,7 +366,7 @@ Public Class OldVersions
             LB1.Items.Add(ex.Message)
             LB1.Refresh()
         End Try
-        ' BTFehler is shown whenever LB1 holds messages. Button2_Click checks it to decide whether
+        ' BTFehler is shown whenever LB1 holds messages. BT2_Click checks it to decide whether
         ' step 3 appears at once or only after the messages are closed.
         If LB1.Visible = True Then
             BTFehler.Visible = True
@@ -442,7 +442,7 @@ Public Class OldVersions
 
     Private Sub DTP_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DTP.ValueChanged
         ' A filter run still going for the earlier date is stopped before the grid is cleared.
-        If TH IsNot Nothing AndAlso TH.IsAlive Then Button6_Click(sender, e)
+        If TH IsNot Nothing AndAlso TH.IsAlive Then BTStopp_Click(sender, e)
         DGV.Rows.Clear()
         DGV.Visible = False
         BT4.Visible = True
@@ -495,7 +495,7 @@ Public Class OldVersions
         End If
     End Sub
 
-    Private Sub Button7_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT6.Click
+    Private Sub BT6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BT6.Click
 
         ' The list is rebuilt just before deleting, so folders that got files since the last check
         ' are left alone.

@@ -28,7 +28,7 @@ Public Class OldVersionsTests
         Return voll
     End Function
 
-    ''' <summary>Step 1 as Button1_Click leaves it once its dialog returns the folder; then Step 2.</summary>
+    ''' <summary>Step 1 as BT1_Click leaves it once its dialog returns the folder; then Step 2.</summary>
     Private Sub Schritt1und2(ByVal pfad As String)
         Fenster.GetType().GetField("Suchpfad", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(Fenster, pfad)
         Fenster.GB1.Visible = True
