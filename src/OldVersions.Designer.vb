@@ -46,7 +46,7 @@ Partial Class OldVersions
         Me.keineAuswählen = New System.Windows.Forms.Button
         Me.AlleAuswählen = New System.Windows.Forms.Button
         Me.CMS = New System.Windows.Forms.ContextMenuStrip(Me.components)
-        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.SelectierenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.DeselectierenToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
         Me.GB1 = New System.Windows.Forms.GroupBox
         Me.LB4 = New System.Windows.Forms.Label
@@ -274,15 +274,15 @@ Partial Class OldVersions
         '
         'CMS
         '
-        Me.CMS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.DeselectierenToolStripMenuItem})
+        Me.CMS.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.SelectierenToolStripMenuItem, Me.DeselectierenToolStripMenuItem})
         Me.CMS.Name = "CMS"
         Me.CMS.Size = New System.Drawing.Size(144, 48)
         '
-        'ToolStripMenuItem1
+        'SelectierenToolStripMenuItem
         '
-        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
-        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(143, 22)
-        Me.ToolStripMenuItem1.Text = "selectieren"
+        Me.SelectierenToolStripMenuItem.Name = "SelectierenToolStripMenuItem"
+        Me.SelectierenToolStripMenuItem.Size = New System.Drawing.Size(143, 22)
+        Me.SelectierenToolStripMenuItem.Text = "selectieren"
         '
         'DeselectierenToolStripMenuItem
         '
@@ -494,7 +494,7 @@ Partial Class OldVersions
     Friend WithEvents keineAuswählen As System.Windows.Forms.Button
     Friend WithEvents AlleAuswählen As System.Windows.Forms.Button
     Friend WithEvents CMS As System.Windows.Forms.ContextMenuStrip
-    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SelectierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DeselectierenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GB1 As System.Windows.Forms.GroupBox
     Friend WithEvents GB2 As System.Windows.Forms.GroupBox

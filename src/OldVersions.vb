@@ -375,7 +375,7 @@ Public Class OldVersions
 
     End Sub
 
-    Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
+    Private Sub SelectierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectierenToolStripMenuItem.Click
         Dim dgvrs As DataGridViewSelectedRowCollection = DGV.SelectedRows
         For Each dgvr As DataGridViewRow In dgvrs
             dgvr.Cells(2).Value = True

@@ -224,8 +224,8 @@ Public Class OldVersionsTests
         Fenster.DGV.Rows(0).Selected = True
         Fenster.DGV.Rows(1).Selected = True
         Dim kByte As Integer = CInt(Fenster.DGV(1, 0).Value) + CInt(Fenster.DGV(1, 1).Value)
-        Fenster.ToolStripMenuItem1.PerformClick()
-        Fenster.ToolStripMenuItem1.PerformClick()
+        Fenster.SelectierenToolStripMenuItem.PerformClick()
+        Fenster.SelectierenToolStripMenuItem.PerformClick()
         Assert.Equal("2", Fenster.LBAnzahlSelect.Text)
         Assert.Equal(kByte.ToString, Fenster.LBFreikByte.Text)
         Fenster.DGV.Rows(1).Selected = False
