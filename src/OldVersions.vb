@@ -211,8 +211,8 @@ Public Class OldVersions
         Me.Cursor = Windows.Forms.Cursors.WaitCursor
         ' Filtering runs on its own thread so a Stopp click can be handled. Start returns at once,
         ' so the cursor below is reset right away.
-        th = New System.Threading.Thread(AddressOf PrüfeDatei)
-        th.Start()
+        TH = New System.Threading.Thread(AddressOf PrüfeDatei)
+        TH.Start()
         Me.Cursor = Windows.Forms.Cursors.Default
     End Sub
 
@@ -278,7 +278,7 @@ Public Class OldVersions
 
 #End Region
 
-#Region "GetleereOrdner"
+#Region "GetLeereOrdner"
     Private Sub GetLeereOrdner(ByVal PfadSammlung As ArrayList)
         leereOrdner.Clear()
         For Each AktDir As String In PfadSammlung
@@ -340,14 +340,14 @@ Public Class OldVersions
         Dim myAktDir As String
 
 
-        Dim MyAkudirs() As String
+        Dim MyAktDirs() As String
 
 
         Try
 
-            MyAkudirs = Directory.GetDirectories(Pfad)
+            MyAktDirs = Directory.GetDirectories(Pfad)
 
-            For Each myAktDir In MyAkudirs
+            For Each myAktDir In MyAktDirs
                 ' Contains tests the folder's own name, not the whole path, and is case-sensitive.
                 ' A matching folder is not searched further, so its subfolders are never
                 ' collected.
@@ -376,15 +376,13 @@ Public Class OldVersions
     End Sub
 
     Private Sub SelectierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SelectierenToolStripMenuItem.Click
-        Dim dgvrs As DataGridViewSelectedRowCollection = DGV.SelectedRows
-        For Each dgvr As DataGridViewRow In dgvrs
+        For Each dgvr As DataGridViewRow In DGV.SelectedRows
             dgvr.Cells(2).Value = True
         Next
     End Sub
 
     Private Sub DeselectierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeselectierenToolStripMenuItem.Click
-        Dim dgvrs As DataGridViewSelectedRowCollection = DGV.SelectedRows
-        For Each dgvr As DataGridViewRow In dgvrs
+        For Each dgvr As DataGridViewRow In DGV.SelectedRows
             dgvr.Cells(2).Value = False
         Next
     End Sub
@@ -408,15 +406,15 @@ Public Class OldVersions
         Try
 
             Dim MyFile As String
-            For Each dgrv As DataGridViewRow In DGV.Rows
+            For Each dgvr As DataGridViewRow In DGV.Rows
                 ' An unset checkbox value converts to False, so only ticked rows are deleted.
-                If CBool(dgrv.Cells(2).Value) Then
-                    MyFile = dgrv.Cells(0).Value.ToString
+                If CBool(dgvr.Cells(2).Value) Then
+                    MyFile = dgvr.Cells(0).Value.ToString
 
                     ' Files already gone are skipped. Any other failure goes to the Catch, stops
                     ' the remaining deletions and leaves the grid unchanged.
                     If System.IO.File.Exists(MyFile) Then
-                        System.IO.File.Delete(dgrv.Cells(0).Value.ToString)
+                        System.IO.File.Delete(MyFile)
                     End If
                 End If
             Next
